@@ -1,0 +1,143 @@
+Imports System.IO
+Imports System.Threading
+Imports System.Web.Services
+Imports System.Xml
+Imports System.Net.Mail
+Imports Microsoft.VisualBasic.FileIO
+Imports System.Security.Cryptography
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PictureBox1.Image = Nothing
+        Dim frmNews As New frmUpdates
+        frmNews.RichTextBox1.Text = My.Computer.FileSystem.ReadAllText("ReadMe.txt")
+        frmNews.ShowDialog()
+
+
+        GetServers()
+        lblTodo.Text = My.Computer.FileSystem.ReadAllText("Todo.txt")
+
+
+        ' The order the columns are added sets their order in the table.
+        dtMissionsList.TableName = "Missions"
+        Dim MissionName As New DataColumn
+        MissionName.ColumnName = "Mission Name"
+        dtMissionsList.Columns.Add(MissionName)
+
+        Dim Param1 As New DataColumn
+        Param1.ColumnName = "Param 1"
+        dtMissionsList.Columns.Add(Param1)
+
+        Dim Param2 As New DataColumn
+        Param2.ColumnName = "Param 2"
+        dtMissionsList.Columns.Add(Param2)
+
+        Dim Difficulty As New DataColumn
+        Difficulty.ColumnName = "Difficulty"
+        dtMissionsList.Columns.Add(Difficulty)
+
+        ' Gives 26 choices, 0 through 25, for each mission parameter.
+        For i As Integer = 0 To 25
+            cbxParam1.Items.Add(i)
+            cbxParam2.Items.Add(i)
+        Next
+
+        ' Gives 33 choices, 0 through 32.
+        For i As Integer = 0 To 32
+            cbxMaxPlayers.Items.Add(i)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the server list file and binds it to ComboBox1. Whenever the file is missing or holds
+    ''' no server rows, the server editor opens and this method calls itself again.
+    ''' </summary>
+    Private Sub GetServers()
+        Dim Fail As Boolean = False
+        If File.Exists(FileLocation) Then
+            Try
+                ' ReadXml merges into whatever the DataSet already holds, so the rows from an
+                ' earlier read are cleared first to keep them from being listed twice.
+                dtServerList.Clear()
+                dtServerList.ReadXml(FileLocation)
+                'This is throwing a error if there is no data in the dt after reading the xml
+                If dtServerList.Tables.Count > 0 Then
+                    If dtServerList.Tables(0).Rows.Count > 0 Then
+                        Dim dt2 As New DataTable
+                        ' Binding an empty table first detaches the previous source, so the list
+                        ' is rebuilt from the reloaded table.
+                        ComboBox1.DataSource = dt2
+                        ComboBox1.Refresh()
+                        ComboBox1.DataSource = dtServerList.Tables(0)
+                        If dtServerList.Tables(0).Rows.Count = 0 Then
+                        Else
+                            ComboBox1.DisplayMember = "Server Name"
+                            ' SelectedValue then yields the web service location of the chosen
+                            ' server, not its name.
+                            ComboBox1.ValueMember = "Web Service Location"
+                            ComboBox1.Refresh()
+                        End If
+                    Else
+                        Fail = True
+                    End If
+                Else
+                    Fail = True
+                End If
+            Catch ex As Exception
+
+            End Try
+            ' An exception while reading leaves Fail False, so a file that cannot be parsed does
+            ' not open the editor.
+            If Fail = True Then
+                Dim frmEditServ As New frmEditServers
+                frmEditServ.ShowDialog()
+                If frmEditServ.DialogResult = Windows.Forms.DialogResult.No Then
+                    dtServerList.ReadXml(FileLocation)
+                    If dtServerList.Tables(0).Rows.Count = 0 Then
+                        'There are no servers
+                    End If
+
+                    Me.Close()
+                End If
+
+                ' Runs after the editor closes to rebind. It prompts again while the file still
+                ' has no rows.
+                GetServers()
+            End If
+        Else
+            Dim frmEditServ As New frmEditServers
+            frmEditServ.ShowDialog()
+            ' This runs before the Cancel check, so a file that is still missing opens the editor
+            ' again first.
+            GetServers()
+
+            If frmEditServ.DialogResult = Windows.Forms.DialogResult.Cancel Then
+                Me.Close()
+            End If
+        End If
+
+    End Sub
+
+    Private Function ServerConnect() As Boolean
+        Try
+
+            ' The versions must match as exact strings. Any difference, even in spacing, refuses
+            ' the connection.
+            Dim oMsg As String = oWS.VersionVerify()
+            Dim s As String = ""
+            If oMsg <> Version Then
+                s = "Server Version: " & oMsg & vbCrLf & "Client Version: " & Version & vbCrLf & vbCrLf & "Version do not match. Cannot connect"
+                MsgBox(s, MsgBoxStyle.Critical, "Version Mismatch")
+                Return False
+            End If
+            Return True
+        Catch ex As Exception
+            MsgBox(ex.ToString, MsgBoxStyle.Critical, ex.Message)
+            Return False
+        End Try
+
+    End Function
+
+End Class

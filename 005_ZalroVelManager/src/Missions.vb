@@ -1,0 +1,6 @@
+Partial Class Missions
+    Partial Class MissionsDataTable
+
+    End Class
+
+End Class

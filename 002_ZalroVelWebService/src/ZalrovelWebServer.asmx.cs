@@ -857,7 +857,7 @@ namespace ZalroVel_Web_Service
                 }
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 2)
                 {
-                    string returnList = Strings.Replace(My.MyWebExtension.Computer.FileSystem.ReadAllText(strMainDirectory + "\\ban.txt"), "\r\n", "||", 1, -1, CompareMethod.Binary);
+                    string returnList = Strings.Replace(My.MyWebExtension.Computer.FileSystem.ReadAllText(strMainDirectory + "\\ban.txt"), Environment.NewLine, "||", 1, -1, CompareMethod.Binary);
                     return returnList;
                 }
                 logUserName = Conversions.ToString(strUserName);

@@ -145,8 +145,8 @@ Public Class Form1
         bits = New BitArray(receiveBytes)
 
         Dim returnData As String
-        ' The reply is read as UTF-16, two bytes per character, so 10 bytes give 5 characters.
-        returnData = System.Text.Encoding.Unicode.GetString(receiveBytes)
+        ' Read as ASCII, one byte per character, as the query and the reset are sent.
+        returnData = System.Text.Encoding.ASCII.GetString(receiveBytes)
         ' The text is passed to the UI thread through ProgressChanged, which writes the log.
         bwpReceiveUDP.ReportProgress(0, returnData)
 

@@ -37,6 +37,7 @@ Partial Public Class Form1
         Dim Difficulty As New DataColumn
         Difficulty.ColumnName = "Difficulty"
         dtMissionsList.Columns.Add(Difficulty)
+        dgMissions.DataSource = dtMissionsList
 
         ' Gives 26 choices, 0 through 25, for each mission parameter.
         For i As Integer = 0 To 25

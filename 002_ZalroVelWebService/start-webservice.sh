@@ -2,11 +2,12 @@
 # Starts the ZalroVel web service on Mono's ASP.NET: fastcgi-mono-server4 behind nginx, both on
 # 127.0.0.1, at http://127.0.0.1:$ZALROVEL_PORT/armawebservice/service1.asmx (port 8085 unless set).
 # Builds the service's DLL and the stand-in servers (stubs/), prepares the data folders that
-# Web.config names, and returns once the service answers. `start-webservice.sh stop` stops it all.
+# Web.config names, lays out the web application (service1.asmx, Web.config, resources/, bin/) in
+# $data/app, and returns once the service answers. `start-webservice.sh stop` stops it all.
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
-app=$here/src
 data=/var/tmp/zalrovel
+app=$data/app
 run=$data/run
 port=${ZALROVEL_PORT:-8085}
 fcgi_port=$((port + 1000))
@@ -23,7 +24,10 @@ if [ "${1:-}" = stop ]; then stop; exit 0; fi
 stop
 
 mkdir -p "$data/server/MPMissions" "$data/server/profiles" "$data/teamspeak" "$run"
-dotnet build -v q -nologo "$app/ZalroVelWebService.csproj"
+dotnet build -v q -nologo "$here/src/ZalroVelWebService.csproj"
+rm -rf "$app"
+mkdir -p "$app"
+cp -r "$here/src/service1.asmx" "$here/src/Web.config" "$here/src/resources" "$here/src/bin" "$app/"
 gcc -O2 -o "$data/server/zalrovel_server.exe" "$here/../stubs/game_server.c"
 cp "$data/server/zalrovel_server.exe" "$data/teamspeak/ts3server_win32.exe"
 

@@ -16,7 +16,9 @@ Public Class DeviceClientTests
         Else
             UiDriver.Post(main, Sub() Call New frmEditServers().ShowDialog())
         End If
-        Return UiDriver.WaitForm(Of frmEditServers)()
+        Dim editor As frmEditServers = UiDriver.WaitForm(Of frmEditServers)()
+        UiDriver.WaitUntil(Function() Servers(editor) IsNot Nothing, "the editor to load")
+        Return editor
     End Function
 
     Private Shared Function Servers(ByVal editor As frmEditServers) As DataTable

@@ -35,6 +35,7 @@ Public Class ManagerFixture
         UiDriver.OnUi(news, Sub() news.btnClose.PerformClick())
 
         Dim editor As frmEditServers = UiDriver.WaitForm(Of frmEditServers)()
+        UiDriver.WaitUntil(Function() UiDriver.OnUi(editor, Function() editor.DataGridView1.DataSource IsNot Nothing), "the editor to load")
         UiDriver.OnUi(editor, Sub()
                                   CType(editor.DataGridView1.DataSource, DataTable).Rows.Add("This machine", ServiceUrl)
                                   editor.btnSave.PerformClick()

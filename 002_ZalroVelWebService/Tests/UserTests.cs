@@ -1,4 +1,6 @@
 using System.IO;
+using System.Linq;
+using System.Threading.Tasks;
 using Xunit;
 
 namespace ZalroVel_Web_Service.Tests
@@ -57,6 +59,15 @@ namespace ZalroVel_Web_Service.Tests
 
             Assert.Equal("User manager Deleted", ModifyUser(Admin, AdminPassword, "DeleteUser", "manager", "$//NONE\\\\$", "", Date(-1), Date(1)));
             Assert.Equal(-2, ws.CheckUser(E("manager"), E("manager password")));
+        }
+
+        [Fact]
+        public void LoginsThatComeTogetherAllReadTheUsers()
+        {
+            Task<int>[] logins = Enumerable.Range(0, 16).Select(i => Task.Run(() =>
+                new ZalroVel_Manager.com.galmerel.zalrovel.ZalrovelWebService { Url = Url }.CheckUser(E(Admin), E(AdminPassword)))).ToArray();
+            Assert.All(logins, login => Assert.Equal(4, login.Result));
+            Assert.Equal(4, ws.CheckUser(E(Admin), E(AdminPassword)));
         }
     }
 }

@@ -34,6 +34,9 @@ namespace ZalroVel_Web_Service
         private string strZalrovelVersion = System.Configuration.ConfigurationSettings.AppSettings["ZalrovelVersion"].ToString();
         private string MODSLIST = "";
         private string SettingsFile, UsersFile;
+        // Users.xml is decrypted in place while it is read: one request at a time, or a status call
+        // that comes meanwhile reads it half written and refuses the user.
+        private static readonly object UsersFileLock = new object();
 
         public ZalrovelWebService()
         {
@@ -698,6 +701,7 @@ namespace ZalroVel_Web_Service
         [WebMethod(Description = "Get Users List")]
         public DataTable GetUsers(string strUserName, string strPassword)
         {
+            lock (UsersFileLock)
             try
             {
                 DataTable returnTable;
@@ -725,6 +729,7 @@ namespace ZalroVel_Web_Service
         public string ModifyUser(string strUserName, string strPassword, string userFunction, string userUsername,
                                  string userPassword, string userAdminLevel, string userStartDate, string userStopDate)
         {
+            lock (UsersFileLock)
             try
             {
                 userFunction = des.Decrypt(userFunction);
@@ -958,6 +963,7 @@ namespace ZalroVel_Web_Service
 
         private int VerifyUser(string UserName, string Password)
         {
+            lock (UsersFileLock)
             try
             {
                 UserName = des.Decrypt(UserName);

@@ -7,9 +7,10 @@ Imports System.Threading
 ''' </summary>
 Public Class UiDriver
     Private Const TimeoutSeconds As Integer = 60
+    Private Shared ui As Thread
 
     Public Sub New(ByVal program As Assembly)
-        Dim ui As New Thread(Sub() program.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
+        ui = New Thread(Sub() program.EntryPoint.Invoke(Nothing, New Object() {New String() {}}))
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
@@ -51,13 +52,18 @@ Public Class UiDriver
         Return CType(WaitForm(Function(f) TypeOf f Is T, GetType(T).Name), T)
     End Function
 
-    ''' <summary>Runs the action on the form's UI thread and waits for it: it must open no dialog.</summary>
+    ''' <summary>
+    ''' Runs the action on the form's UI thread and waits for it: it must open no dialog. Mono's
+    ''' Invoke runs it on the calling thread while the form's handle is still being made (as when a
+    ''' Load shows a dialog), so it is posted to the window's thread.
+    ''' </summary>
     Public Shared Sub OnUi(ByVal owner As Form, ByVal action As Action)
-        owner.Invoke(action)
+        If Thread.CurrentThread Is ui Then action() Else owner.EndInvoke(owner.BeginInvoke(action))
     End Sub
 
     Public Shared Function OnUi(Of T)(ByVal owner As Form, ByVal read As Func(Of T)) As T
-        Return CType(owner.Invoke(read), T)
+        If Thread.CurrentThread Is ui Then Return read()
+        Return CType(owner.EndInvoke(owner.BeginInvoke(read)), T)
     End Function
 
     ''' <summary>

@@ -58,8 +58,6 @@ http {
 }
 CONF
 
-# StartServer copies its template from resources\ relative to the working folder: the application's.
-cd "$app"
 MONO_IOMAP=all nohup fastcgi-mono-server4 --applications=/armawebservice:"$app" \
     --socket=tcp:127.0.0.1:$fcgi_port > "$run/fastcgi.log" 2>&1 &
 echo $! > "$run/fastcgi.pid"

@@ -25,7 +25,7 @@ namespace ZalroVel_Web_Service.Tests
         protected HostedService()
         {
             StopStandIns();
-            foreach (string name in new[] { "Users.xml", "ServerSettings2.xml", "ban.txt", "server.cfg", "zalrovel_server.rpt" })
+            foreach (string name in new[] { "Users.xml", "ServerSettings2.xml", "ban.txt", "server.cfg", "server_template.cfg", "zalrovel_server.rpt" })
                 File.Delete(Path.Combine(ServerFolder, name));
             foreach (string mission in Directory.GetFiles(Path.Combine(ServerFolder, "MPMissions")))
                 File.Delete(mission);

@@ -56,7 +56,7 @@ namespace ZalroVel_Web_Service.Tests
             string config = StartedConfig(admin);
             Assert.Contains("hostname = \"Both Forms\";", config);
             Assert.Contains("persistent = 0;", config);
-            Assert.Contains("Hello,\r\nWorld,\r\n", config);
+            Assert.Contains("motd[] = {\n\"Hello\",\r\n\"World\",\r\n};", config);
             Assert.Contains("class Mission0\r\n{\r\n   template=one.Island;\r\n   param1=1;\r\n   param2=2;\r\n   cadetMode = 1;\r\n};", config);
             Assert.Contains("class Mission1\r\n{\r\n   template=two.Island;\r\n   param1=3;\r\n   param2=4;\r\n   cadetMode = 0;\r\n};", config);
 
@@ -80,6 +80,7 @@ namespace ZalroVel_Web_Service.Tests
             string[] admin = { E(Admin), E(AdminPassword) };
             string[] helper = User("helper", 1), banner = User("banner", 2);
             Assert.True(ws.SaveSettingsXML(admin[0], admin[1], Settings()));
+            Assert.False(ws.SaveSettingsXML(banner[0], banner[1], Settings()));
 
             Assert.Equal("Failed", ws.StartServer(helper[0], helper[1]));
             Assert.Equal("Failed", ws.StartTSServer(helper[0], helper[1]));

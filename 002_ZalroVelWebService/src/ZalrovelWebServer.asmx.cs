@@ -32,6 +32,8 @@ namespace ZalroVel_Web_Service
         private string strTSExeName = System.Configuration.ConfigurationSettings.AppSettings["TSExeName"].ToString();
         private string strTSDirectory = System.Configuration.ConfigurationSettings.AppSettings["TSLocation"].ToString();
         private string strZalrovelVersion = System.Configuration.ConfigurationSettings.AppSettings["ZalrovelVersion"].ToString();
+        private string strFirstUserName = System.Configuration.ConfigurationSettings.AppSettings["FirstUserName"].ToString();
+        private string strFirstUserPassword = System.Configuration.ConfigurationSettings.AppSettings["FirstUserPassword"].ToString();
         private string MODSLIST = "";
         private string SettingsFile, UsersFile;
         // Users.xml is decrypted in place while it is read: one request at a time, or a status call
@@ -40,12 +42,8 @@ namespace ZalroVel_Web_Service
 
         public ZalrovelWebService()
         {
-            key = new byte[]
-                      {
-                          1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21,
-                          22, 23, 24
-                      };
-            iv = new byte[] { 1, 2, 3, 4, 5, 6, 7, 8 };
+            key = Convert.FromBase64String(System.Configuration.ConfigurationSettings.AppSettings["EncryptionKey"]);
+            iv = Convert.FromBase64String(System.Configuration.ConfigurationSettings.AppSettings["EncryptionIV"]);
             des = new TripleDES(key, iv);
 
             SettingsFile = strMainDirectory + "\\ServerSettings2.xml";
@@ -108,7 +106,7 @@ namespace ZalroVel_Web_Service
         {
             try
             {
-                LogFileName = strMainDirectory + "\\" + LogFileName;
+                LogFileName = strMainDirectory + "\\" + Path.GetFileName(LogFileName.Replace('\\', '/'));
                 string LogTempFile = strMainDirectory + "\\LogTemp.txt";
                 if (File.Exists(LogFileName))
                 {
@@ -153,6 +151,7 @@ namespace ZalroVel_Web_Service
                 else
                 {
                     LogFailure("Failed Settings Change attempt", ref strUserName, "$//NONE\\\\$");
+                    return false;
                 }
                 return true;
             }
@@ -195,8 +194,8 @@ namespace ZalroVel_Web_Service
                 MyException = new DataSet();
                 MyException.Tables.Add(exceptionDT);
 
-                string decryptedUserName = des.Decrypt(strUserName);
-                LogFailure(ex.Message, ref decryptedUserName, "$//NONE\\\\$");
+                string logUserName = strUserName;
+                LogFailure(ex.Message, ref logUserName, "$//NONE\\\\$");
                 return MyException;
             }
 
@@ -252,7 +251,7 @@ namespace ZalroVel_Web_Service
 
                     if (!(File.Exists(strMainDirectory + "\\" + strTemplateFile)))
                     {
-                        File.Copy("resources\\" + strTemplateFile, strMainDirectory + "\\" + strTemplateFile);
+                        File.Copy(HttpRuntime.AppDomainAppPath + "resources\\" + strTemplateFile, strMainDirectory + "\\" + strTemplateFile);
                     }
                     string strFile = My.MyWebExtension.Computer.FileSystem.ReadAllText(strMainDirectory + "\\" + strTemplateFile);
                     //Open setting file
@@ -273,6 +272,10 @@ namespace ZalroVel_Web_Service
                     int intPORT = Conversions.ToInteger(set["PORT"]);
 
                     //Construct the MOTD text
+                    strMOTD = Strings.Replace(strMOTD, "\"", "", 1, -1, CompareMethod.Binary);
+                    strMOTD = Strings.Replace(strMOTD, "[", "", 1, -1, CompareMethod.Binary);
+                    strMOTD = Strings.Replace(strMOTD, "]", "", 1, -1, CompareMethod.Binary);
+                    strMOTD = Strings.Replace(strMOTD, "'", "", 1, -1, CompareMethod.Binary);
                     string[] MOTD = Strings.Split(strMOTD, "|", -1, CompareMethod.Binary);
                     strMOTD = "";
                     foreach (string s in MOTD)
@@ -281,10 +284,6 @@ namespace ZalroVel_Web_Service
                         i = "\"" + Strings.Trim(i) + "\",\r\n";
                         strMOTD = strMOTD + i;
                     }
-                    strMOTD = Strings.Replace(strMOTD, "\"", "", 1, -1, CompareMethod.Binary);
-                    strMOTD = Strings.Replace(strMOTD, "[", "", 1, -1, CompareMethod.Binary);
-                    strMOTD = Strings.Replace(strMOTD, "]", "", 1, -1, CompareMethod.Binary);
-                    strMOTD = Strings.Replace(strMOTD, "'", "", 1, -1, CompareMethod.Binary);
                     if (strMODS != "")
                     {
                         MODSLIST = strMODS;
@@ -616,7 +615,7 @@ namespace ZalroVel_Web_Service
             {
                 if (VerifyUser(strUserName, strPassword) > 2)
                 {
-                    MissionName = strMissionDirectory + "\\" + MissionName + ".pbo";
+                    MissionName = strMissionDirectory + "\\" + Path.GetFileName(MissionName.Replace('\\', '/')) + ".pbo";
                     if (File.Exists(MissionName))
                     {
                         File.Delete(MissionName);
@@ -654,18 +653,20 @@ namespace ZalroVel_Web_Service
                         {
                             throw new Exception("Base Folder does not exist and could not create.");
                         }
+                        strFileName = Path.GetFileName(strFileName.Replace('\\', '/'));
                         newFile = System.IO.File.Open(strMissionDirectory + strFileName, System.IO.FileMode.Create, System.IO.FileAccess.Write);
                         long longlen = objFile.Length;
                         newFile.Write(objFile, 0, (int)longlen);
                         newFile.Flush();
                         newFile.Close();
-                        boolReturn = true;
                         string earlyName = Strings.Replace(strFileName, "_", " ", 1, -1, CompareMethod.Binary);
                         File.Move(strMissionDirectory + strFileName, strMissionDirectory + earlyName);
+                        boolReturn = true;
                     }
                     catch (Exception ex)
                     {
-                        LogFailure(ex.ToString(), ref strUserName, "$//NONE\\\\$");
+                        string logUserName = strUserName;
+                        LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
                         strReturn = "Exception Occurred. Error: " + ex.Message;
                     }
                     finally
@@ -967,7 +968,7 @@ namespace ZalroVel_Web_Service
             try
             {
                 UserName = des.Decrypt(UserName);
-                if (!(File.Exists(UsersFile)) & (Operators.CompareString(UserName, "tempadministrator", false)) == 0 & (Operators.CompareString(des.Decrypt(Password), "password", false) == 0))
+                if (!(File.Exists(UsersFile)) & (Operators.CompareString(UserName, strFirstUserName, false)) == 0 & (Operators.CompareString(des.Decrypt(Password), strFirstUserPassword, false) == 0))
                 {
                     return -1;
                 }

@@ -200,7 +200,7 @@ Public Class ManagerTests
         Assert.Contains("hostname = ""Test Server"";", config)
         Assert.Contains("maxPlayers = 12;", config)
         Assert.Contains("persistent = 1;", config)
-        Assert.Contains("Welcome," & vbCrLf & "Have fun,", config)
+        Assert.Contains("""Welcome""," & vbCrLf & """Have fun"",", config)
         Assert.Contains("template=first mission.Island;" & vbCrLf & "   param1=3;" & vbCrLf & "   param2=4;" & vbCrLf & "   cadetMode = 0;", config)
         Assert.Contains("-config=server.cfg", ServerFile("zalrovel_server.rpt"))
 

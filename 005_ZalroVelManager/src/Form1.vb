@@ -67,11 +67,11 @@ Partial Public Class Form1 'Main Form
     Friend WithEvents rtbLogData As System.Windows.Forms.RichTextBox
 
     ''' <summary>
-    ''' The web service's own key and IV (the bytes 1 to 24 and 1 to 8): with any other pair it can
-    ''' read no name or password that the Manager sends.
+    ''' The Triple DES key and IV from the settings (Base64): the pair in the web service's
+    ''' Web.config, or it can read no name or password that the Manager sends.
     ''' </summary>
-    Private ReadOnly key() As Byte = {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24}
-    Private ReadOnly iv() As Byte = {1, 2, 3, 4, 5, 6, 7, 8}
+    Private ReadOnly key() As Byte = Convert.FromBase64String(My.Settings.EncryptionKey)
+    Private ReadOnly iv() As Byte = Convert.FromBase64String(My.Settings.EncryptionIV)
     ''' <summary>
     ''' des is built from key and iv in a field initializer, and field initializers run in
     ''' declaration order, so key and iv must stay declared above this line or they would still be

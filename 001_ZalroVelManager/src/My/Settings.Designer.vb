@@ -26,6 +26,24 @@ Namespace My
                 Return CType(Me("ZalroVel_Manager_com_galmerel_zalrovel_ZalrovelWebService"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("AQIDBAUGBwgJCgsMDQ4PEBESExQVFhcY")>  _
+        Public ReadOnly Property EncryptionKey() As String
+            Get
+                Return CType(Me("EncryptionKey"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("AQIDBAUGBwg=")>  _
+        Public ReadOnly Property EncryptionIV() As String
+            Get
+                Return CType(Me("EncryptionIV"),String)
+            End Get
+        End Property
     End Class
     
     <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _

@@ -48,6 +48,26 @@ Public Class ServerQueryTests
     End Sub
 
     <Fact>
+    Public Sub ServerInfoLogsTheReplyOfTheServer()
+        WaitForListener()
+        Using server As New System.Net.Sockets.UdpClient(New System.Net.IPEndPoint(System.Net.IPAddress.Loopback, 0))
+            server.Client.ReceiveTimeout = 10000
+            UiDriver.OnUi(form, Sub()
+                                    form.txbQryIP.Text = "127.0.0.1"
+                                    form.txbQryPort.Text = CStr(CType(server.Client.LocalEndPoint, System.Net.IPEndPoint).Port)
+                                    form.btnServerQuery.PerformClick()
+                                End Sub)
+            ' The server answers where the query came from.
+            Dim client As New System.Net.IPEndPoint(System.Net.IPAddress.Any, 0)
+            server.Receive(client)
+            Dim reply As Byte() = System.Text.Encoding.ASCII.GetBytes("reply of the server")
+            server.Send(reply, reply.Length, client)
+        End Using
+        UiDriver.WaitUntil(Function() Log().Contains("reply of the server"), "the reply in the log")
+        WaitForListener()
+    End Sub
+
+    <Fact>
     Public Sub ServerInfoWritesAnAddressThatIsNoneAsAnError()
         Dim before As String = Log()
         UiDriver.OnUi(form, Sub()
@@ -59,6 +79,38 @@ Public Class ServerQueryTests
         Dim added As String = Log().Substring(0, Log().Length - before.Length)
         Assert.NotEqual("", added)
         Assert.DoesNotContain("No of bytes send", added)
+    End Sub
+
+    <Fact>
+    Public Sub APortThatIsNoNumberIsNotKeptAndResetLogsAPortOutOfRange()
+        WaitForListener()
+        Dim port As String = UiDriver.OnUi(form, Function() form.txbQryPort.Text)
+        UiDriver.OnUi(form, Sub()
+                                form.txbQryIP.Text = "127.0.0.1"
+                                form.txbQryPort.Text = "not a port"
+                                form.btnServerQuery.PerformClick()
+                                form.btnReset.PerformClick()
+                                form.txbQryPort.Text = port
+                            End Sub)
+        Assert.Equal(port, ZalroVel_Server_Query.My.MySettings.Default.Port)
+
+        ' The listener can't take a port out of range, and a reset can't reach it.
+        UiDriver.OnUi(form, Sub()
+                                form.txbQryPort.Text = "70000"
+                                form.btnReset.PerformClick()
+                            End Sub)
+        UiDriver.WaitUntil(Function() UiDriver.OnUi(form, Function() form.intCurrentPort) = 70000, "the listener's port")
+        Dim before As String = Log()
+        UiDriver.OnUi(form, Sub() form.btnReset.PerformClick())
+        Dim added As String = Log().Substring(0, Log().Length - before.Length)
+        Assert.Contains("port", added)
+        Assert.DoesNotContain("No of bytes send", added)
+
+        UiDriver.OnUi(form, Sub()
+                                form.txbQryPort.Text = port
+                                form.btnReset.PerformClick()
+                            End Sub)
+        WaitForListener()
     End Sub
 
     <Fact>

@@ -95,30 +95,23 @@ Public Class Form1
     ''' <remarks></remarks>
     Private Sub btnServerQuery_Click(sender As System.Object, e As System.EventArgs) Handles btnServerQuery.Click
         Try
-            ' Settings are stored before the address and port are parsed, so even an entry that
-            ' then fails is remembered and saved on exit.
-            My.Settings.IP = txbQryIP.Text
-            My.Settings.Port = txbQryPort.Text
-
-            Dim udpClient As New System.Net.Sockets.UdpClient
+            ' The query goes out from the listener's socket, so the server's reply, which goes back
+            ' to the port it came from, reaches the listener.
+            Dim udpClient As System.Net.Sockets.UdpClient = receivingUdpClient
             Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse(txbQryIP.Text)
             ' A bad address or non-numeric port throws here and is written to the log by the outer
             ' Catch.
             Dim port As Integer = CInt(txbQryPort.Text)
             Dim sendBytes As Byte() = {}
 
-            'Connect to the host
-            Try
-                udpClient.Connect(ip, port)
-            Catch ex As Exception
-                udpClient.Client.Close()
-                udpClient.Connect(ip, port)
-            End Try
-
             sendBytes = System.Text.Encoding.ASCII.GetBytes(";þý.CORYÿÿ.")
 
-            ' Send with no endpoint goes to the host given to Connect.
-            Dim bytesSent As Integer = udpClient.Send(sendBytes, sendBytes.Length)
+            Dim bytesSent As Integer = udpClient.Send(sendBytes, sendBytes.Length, New System.Net.IPEndPoint(ip, port))
+
+            ' Settings are stored once the query is sent, so an entry that fails is not kept for the
+            ' listener and saved on exit.
+            My.Settings.IP = txbQryIP.Text
+            My.Settings.Port = txbQryPort.Text
 
             UpdateQueryLog("No of bytes send " & bytesSent)
         Catch ex As Exception
@@ -137,7 +130,7 @@ Public Class Form1
                                             ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwpReceiveUDP.DoWork
 
         bwpReceiveUDP.ReportProgress(0, "Waiting for reply")
-        SocketNO = CInt(txbQryPort.Text)
+        SocketNO = intCurrentPort
         receivingUdpClient = New System.Net.Sockets.UdpClient(SocketNO)
         Dim bits As BitArray
         'Wait for a connection
@@ -193,27 +186,34 @@ Public Class Form1
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub btnReset_Click(sender As System.Object, e As System.EventArgs) Handles btnReset.Click
-        My.Settings.Port = txbQryPort.Text
-
-        Dim udpClient As New System.Net.Sockets.UdpClient
-        ' A datagram sent to the local listener ends its blocking Receive, so the worker finishes
-        ' and the timer starts a new one.
-        Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
-        Dim port As Integer = intCurrentPort
-        Dim sendBytes As Byte() = {}
-
-        'Connect to the host
         Try
-            udpClient.Connect(ip, port)
+            ' Only a number is kept: the timer reads the port back as one.
+            My.Settings.Port = CInt(txbQryPort.Text)
+
+            Dim udpClient As New System.Net.Sockets.UdpClient
+            ' A datagram sent to the local listener ends its blocking Receive, so the worker finishes
+            ' and the timer starts a new one.
+            Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
+            Dim port As Integer = intCurrentPort
+            Dim sendBytes As Byte() = {}
+
+            'Connect to the host
+            Try
+                udpClient.Connect(ip, port)
+            Catch ex As Exception
+                udpClient.Close()
+                udpClient = New System.Net.Sockets.UdpClient
+                udpClient.Connect(ip, port)
+            End Try
+
+            sendBytes = System.Text.Encoding.ASCII.GetBytes("RESET UDP")
+            Dim bytesSent As Integer = udpClient.Send(sendBytes, sendBytes.Length)
+            udpClient.Close()
+
+            UpdateQueryLog("No of bytes send " & bytesSent)
         Catch ex As Exception
-            udpClient.Client.Close()
-            udpClient.Connect(ip, port)
+            UpdateQueryLog(ex.Message)
         End Try
-
-        sendBytes = System.Text.Encoding.ASCII.GetBytes("RESET UDP")
-        Dim bytesSent As Integer = udpClient.Send(sendBytes, sendBytes.Length)
-
-        UpdateQueryLog("No of bytes send " & bytesSent)
 
     End Sub
 End Class

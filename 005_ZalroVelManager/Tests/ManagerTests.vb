@@ -89,6 +89,52 @@ Public Class ManagerTests
     End Sub
 
     <Fact>
+    Public Sub CancellingTheEditorWithNoServersClosesTheManagerAndAListThatCantBeReadIsKept()
+        Dim list As String = OnUi(Function() form.FileLocation)
+        Dim closings As Integer = 0
+        Dim keepOpen As FormClosingEventHandler = Sub(s, e)
+                                                      closings += 1
+                                                      e.Cancel = True
+                                                  End Sub
+        AddHandler form.FormClosing, keepOpen
+        Try
+            ' A list with no servers, then none at all: after Edit Servers' editor the list opens
+            ' another, and cancelling that one closes the Manager.
+            For Each saved As String In {"<NewDataSet />", Nothing}
+                If saved Is Nothing Then File.Delete(list) Else File.WriteAllText(list, saved)
+                Dim done = Post(Sub() form.btnEditServers.PerformClick())
+                For Each shown As Integer In {1, 2}
+                    Dim editor As frmEditServers = UiDriver.WaitForm(Of frmEditServers)()
+                    UiDriver.OnUi(editor, Sub() editor.btnCancel.PerformClick())
+                    UiDriver.WaitUntil(Function() Not editor.Visible, "the editor to close")
+                Next
+                UiDriver.Finish(done)
+            Next
+            Assert.Equal(2, closings)
+        Finally
+            RemoveHandler form.FormClosing, keepOpen
+        End Try
+
+        File.WriteAllText(list, "<NewDataSet><Servers>")
+        Dim failed = Post(Sub() form.btnEditServers.PerformClick())
+        Assert.Contains("servers.xml", UiDriver.AnswerMessageBox("OK"))
+        UiDriver.AnswerMessageBox("OK")
+        UiDriver.Finish(failed)
+        Assert.Equal("<NewDataSet><Servers>", File.ReadAllText(list))
+
+        ' The list as the start saved it.
+        File.Delete(list)
+        Dim restored = Post(Sub() form.btnEditServers.PerformClick())
+        Dim again As frmEditServers = UiDriver.WaitForm(Of frmEditServers)()
+        UiDriver.OnUi(again, Sub()
+                                 CType(again.DataGridView1.DataSource, DataTable).Rows.Add("This machine", ManagerFixture.ServiceUrl)
+                                 again.btnSave.PerformClick()
+                             End Sub)
+        UiDriver.Finish(restored)
+        Assert.Equal(ManagerFixture.ServiceUrl, OnUi(Function() form.ComboBox1.SelectedValue))
+    End Sub
+
+    <Fact>
     Public Sub AWrongPasswordIsRefusedTheFirstRunAddsAnAdministratorAndEachLevelSeesItsTabs()
         File.Delete(Path.Combine(ManagerFixture.ServerFolder, "Users.xml"))
         Assert.NotNull(Connect("tempadministrator", "wrong"))

@@ -53,7 +53,8 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Reads the server list file and binds it to ComboBox1. Whenever the file is missing or holds
-    ''' no server rows, the server editor opens and this method calls itself again.
+    ''' no server rows, the server editor opens: this method calls itself again after a save, and
+    ''' the Manager closes when the editor is cancelled.
     ''' </summary>
     Private Sub GetServers()
         Dim Fail As Boolean = False
@@ -87,35 +88,35 @@ Partial Public Class Form1
                     Fail = True
                 End If
             Catch ex As Exception
-
+                MsgBox(FileLocation & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Servers")
             End Try
             ' An exception while reading leaves Fail False, so a file that cannot be parsed does
             ' not open the editor.
             If Fail = True Then
                 Dim frmEditServ As New frmEditServers
                 frmEditServ.ShowDialog()
-                If frmEditServ.DialogResult = Windows.Forms.DialogResult.No Then
+                If frmEditServ.DialogResult <> Windows.Forms.DialogResult.OK Then
                     dtServerList.ReadXml(FileLocation)
-                    If dtServerList.Tables(0).Rows.Count = 0 Then
+                    If dtServerList.Tables.Count = 0 OrElse dtServerList.Tables(0).Rows.Count = 0 Then
                         'There are no servers
                     End If
 
                     Me.Close()
+                Else
+                    ' Runs after the editor saved to rebind. It prompts again while the file still
+                    ' has no rows.
+                    GetServers()
                 End If
-
-                ' Runs after the editor closes to rebind. It prompts again while the file still
-                ' has no rows.
-                GetServers()
             End If
         Else
             Dim frmEditServ As New frmEditServers
             frmEditServ.ShowDialog()
-            ' This runs before the Cancel check, so a file that is still missing opens the editor
-            ' again first.
-            GetServers()
 
-            If frmEditServ.DialogResult = Windows.Forms.DialogResult.Cancel Then
+            If frmEditServ.DialogResult <> Windows.Forms.DialogResult.OK Then
                 Me.Close()
+            Else
+                ' After a save; a file that is still missing opens the editor again.
+                GetServers()
             End If
         End If
 

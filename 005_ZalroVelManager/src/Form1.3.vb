@@ -15,6 +15,7 @@ Partial Public Class Form1
     End Enum
 
     Private Sub btnResetPassword_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnResetPassword.Click
+        If dgvUsers.SelectedRows.Count = 0 Then Return
         Dim frmResetPW As New frmResetPassword()
         frmResetPW.ShowDialog()
 
@@ -72,7 +73,7 @@ Partial Public Class Form1
             End If
 
         Catch eX As Exception
-
+            MsgBox(eX.Message, MsgBoxStyle.Critical, "Edit User")
         End Try
 
         Me.tsbRefresh.PerformClick()
@@ -80,6 +81,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnDeleteUser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteUser.Click
+        If dgvUsers.SelectedRows.Count = 0 Then Return
         Dim currentRow As Integer = dgvUsers.SelectedRows(0).Index
 
         If MsgBox("Are you sure you want to delete user '" & dgvUsers.Item(0, currentRow).Value & "'?", MsgBoxStyle.YesNo, "Delete User") = MsgBoxResult.Yes Then
@@ -114,7 +116,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub bwpUploadFile_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwpUploadFile.DoWork
-        Dim newfle As New IO.FileInfo(txbNewMission.Text)
+        Dim newfle As New IO.FileInfo(e.Argument)
         doFileUploadViaWebService(newfle)
     End Sub
 

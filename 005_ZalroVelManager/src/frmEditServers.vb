@@ -31,6 +31,7 @@ Public Class frmEditServers
                 If dtServerList.Tables.Count = 0 Then
                     MakeTable()
                 ElseIf dtServerList.Tables(0).Rows.Count = 0 Then
+                    dtServerList.Tables.Clear()
                     MakeTable()
                 End If
             Else
@@ -40,7 +41,9 @@ Public Class frmEditServers
 
             DataGridView1.Refresh()
         Catch ex As Exception
-
+            ' The list could not be read: say so and close without saving, so the file is kept.
+            MsgBox(FileLocation & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Edit Servers")
+            Me.DialogResult = Windows.Forms.DialogResult.Abort
         End Try
 
     End Sub

@@ -64,5 +64,15 @@ Public Class DeviceClientTests
             UiDriver.WaitUntil(Function() Not editor.Visible, "the editor to close")
         Next
         Assert.Equal({"Alpha", "Gamma"}, SavedNames())
+
+        ' A list saved with its schema and no servers still opens for a server to be entered.
+        Dim empty As New DataSet
+        empty.Tables.Add("Servers").Columns.AddRange({New DataColumn("Server Name"), New DataColumn("Web Service Location")})
+        empty.WriteXml(FileLocation, XmlWriteMode.WriteSchema)
+        editor = StartedEditor()
+        AddServer(editor, "Delta")
+        UiDriver.OnUi(editor, Sub() editor.btnSave.PerformClick())
+        UiDriver.WaitUntil(Function() Not editor.Visible, "the editor to close")
+        Assert.Equal({"Delta"}, SavedNames())
     End Sub
 End Class

@@ -25,15 +25,16 @@ Public Class frmEditServers
     End Sub
 
     Private Sub frmEditServers_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Any read or bind failure is swallowed, leaving the grid unbound.
+        ' A read or bind failure is shown and the editor closes without saving, so the file is kept.
         Try
             If IO.File.Exists(FileLocation) Then
                 dtServerList.ReadXml(FileLocation)
-                ' The grid binds to Tables(0), so a file with no tables gets a new Servers table
-                ' first.
+                ' The grid binds to Tables(0), so a file with no tables, or with an empty one, gets
+                ' a new Servers table first.
                 If dtServerList.Tables.Count = 0 Then
                     MakeTable()
                 ElseIf dtServerList.Tables(0).Rows.Count = 0 Then
+                    dtServerList.Tables.Clear()
                     MakeTable()
                 End If
             Else
@@ -42,7 +43,8 @@ Public Class frmEditServers
             DataGrid2.DataSource = dtServerList.Tables(0)
             DataGrid2.Refresh()
         Catch ex As Exception
-
+            MsgBox(FileLocation & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Edit Servers")
+            Me.DialogResult = Windows.Forms.DialogResult.Abort
         End Try
     End Sub
 

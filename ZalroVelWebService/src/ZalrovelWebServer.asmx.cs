@@ -50,7 +50,7 @@ namespace ZalroVel_Web_Service
             UsersFile = strMainDirectory + "\\Users.xml";
         }
 
-        private void Empty(object strUserName, object strPassword)
+        private void LogMe(object strUserName, object strPassword)
         {
             string logUserName;
             try
@@ -241,9 +241,9 @@ namespace ZalroVel_Web_Service
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 1)
                 {
                     //Instance Check
-                    foreach (Process CheckS in Process.GetProcesses())
+                    foreach (Process process in Process.GetProcesses())
                     {
-                        if (CheckS.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
                         {
                             return "Process currently running";
                         }
@@ -406,9 +406,9 @@ namespace ZalroVel_Web_Service
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 1)
                 {
                     //Instance Check
-                    foreach (Process CheckS in Process.GetProcesses())
+                    foreach (Process process in Process.GetProcesses())
                     {
-                        if (CheckS.ProcessName == Strings.Replace(strTSExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strTSExeName, ".exe", "", 1, -1, CompareMethod.Binary))
                         {
 
                             return "Process currently running";
@@ -456,11 +456,11 @@ namespace ZalroVel_Web_Service
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 2)
                 {
 
-                    foreach (Process injure in Process.GetProcesses())
+                    foreach (Process process in Process.GetProcesses())
                     {
-                        if (injure.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
                         {
-                            injure.Kill();
+                            process.Kill();
                             logUserName = Conversions.ToString(strUserName);
                             LogGeneral("Server Stopped", ref logUserName, "$//NONE\\\\$");
                             return true;
@@ -494,11 +494,11 @@ namespace ZalroVel_Web_Service
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 2)
                 {
 
-                    foreach (Process injure in Process.GetProcesses())
+                    foreach (Process process in Process.GetProcesses())
                     {
-                        if (injure.ProcessName == strTSExeName)
+                        if (process.ProcessName == strTSExeName)
                         {
-                            injure.Kill();
+                            process.Kill();
                             logUserName = Conversions.ToString(strUserName);
                             LogGeneral("TS Server Stopped", ref logUserName, "$//NONE\\\\$");
                             return true;
@@ -531,14 +531,14 @@ namespace ZalroVel_Web_Service
             {
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > -2)
                 {
-                    foreach (Process List in Process.GetProcesses())
+                    foreach (Process process in Process.GetProcesses())
                     {
-                        if (List.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
                         {
                             StatusReturn[0] = Conversions.ToString(true);
                             return StatusReturn;
                         }
-                        StatusReturn[2] = StatusReturn[2] + List.ProcessName + " || ";
+                        StatusReturn[2] = StatusReturn[2] + process.ProcessName + " || ";
                     }
                     StatusReturn[0] = Conversions.ToString(false);
                     StatusReturn[1] = "Not Running";
@@ -574,14 +574,14 @@ namespace ZalroVel_Web_Service
             {
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > -2)
                 {
-                    foreach (Process List in Process.GetProcesses())
+                    foreach (Process process in Process.GetProcesses())
                     {
-                        if (List.ProcessName == "ts3server_win32")
+                        if (process.ProcessName == "ts3server_win32")
                         {
                             StatusReturn[0] = Conversions.ToString(true);
                             return StatusReturn;
                         }
-                        StatusReturn[2] = StatusReturn[2] + List.ProcessName + " || ";
+                        StatusReturn[2] = StatusReturn[2] + process.ProcessName + " || ";
                     }
                     StatusReturn[0] = Conversions.ToString(false);
                     StatusReturn[1] = "Not Running";
@@ -659,8 +659,8 @@ namespace ZalroVel_Web_Service
                         newFile.Write(objFile, 0, (int)longlen);
                         newFile.Flush();
                         newFile.Close();
-                        string earlyName = Strings.Replace(strFileName, "_", " ", 1, -1, CompareMethod.Binary);
-                        File.Move(strMissionDirectory + strFileName, strMissionDirectory + earlyName);
+                        string newName = Strings.Replace(strFileName, "_", " ", 1, -1, CompareMethod.Binary);
+                        File.Move(strMissionDirectory + strFileName, strMissionDirectory + newName);
                         boolReturn = true;
                     }
                     catch (Exception ex)
@@ -1095,14 +1095,14 @@ namespace ZalroVel_Web_Service
             {
                 FileName = strMainDirectory + "\\ManagerLog.txt";
             }
-            string Upa = HttpContext.Current.Request.UserHostAddress;
+            string userHostAddress = HttpContext.Current.Request.UserHostAddress;
             bool append = false;
             if (File.Exists(FileName))
             {
                 append = true;
             }
 
-            string temp = "General /// " + DateAndTime.Now + " /// " + Upa + " /// " + Username + "/// " + Message;
+            string temp = "General /// " + DateAndTime.Now + " /// " + userHostAddress + " /// " + Username + "/// " + Message;
             StreamWriter writer = new StreamWriter(FileName, append);
             writer.WriteLine(temp);
             writer.Close();
@@ -1119,14 +1119,14 @@ namespace ZalroVel_Web_Service
             {
                 FileName = strMainDirectory + "\\ManagerLog.txt";
             }
-            string Upa = HttpContext.Current.Request.UserHostAddress;
+            string userHostAddress = HttpContext.Current.Request.UserHostAddress;
             bool append = false;
             if (File.Exists(FileName))
             {
                 append = true;
             }
 
-            string temp = "Failure /// " + DateAndTime.Now + " /// " + Upa + " /// " + Username + "/// " + Message;
+            string temp = "Failure /// " + DateAndTime.Now + " /// " + userHostAddress + " /// " + Username + "/// " + Message;
             StreamWriter writer = new StreamWriter(FileName, append);
             writer.WriteLine(temp);
             writer.Close();

@@ -58,19 +58,19 @@ namespace ZalroVel_Web_Service
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 2)
                 {
                     logUserName = Conversions.ToString(strUserName);
-                    LogGeneral("Log Me", ref logUserName, "$//NONE\\\\$");
+                    LogGeneral("Log Me", ref logUserName);
 
                 }
                 else
                 {
                     logUserName = Conversions.ToString(strUserName);
-                    LogFailure("Log Me", ref logUserName, "$//NONE\\\\$");
+                    LogFailure("Log Me", ref logUserName);
                 }
             }
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
             }
 
         }
@@ -146,18 +146,18 @@ namespace ZalroVel_Web_Service
                 if (VerifyUser(strUserName, strPassword) > 2)
                 {
                     SettingsXML.WriteXml(SettingsFile);
-                    LogGeneral("Config Settings Changed", ref strUserName, "$//NONE\\\\$");
+                    LogGeneral("Config Settings Changed", ref strUserName);
                 }
                 else
                 {
-                    LogFailure("Failed Settings Change attempt", ref strUserName, "$//NONE\\\\$");
+                    LogFailure("Failed Settings Change attempt", ref strUserName);
                     return false;
                 }
                 return true;
             }
             catch (Exception ex)
             {
-                LogFailure(ex.ToString(), ref strUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref strUserName);
                 return false;
             }
         }
@@ -195,7 +195,7 @@ namespace ZalroVel_Web_Service
                 MyException.Tables.Add(exceptionDT);
 
                 string logUserName = strUserName;
-                LogFailure(ex.Message, ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.Message, ref logUserName);
                 return MyException;
             }
 
@@ -209,25 +209,21 @@ namespace ZalroVel_Web_Service
             {
                 if (VerifyUser(strUserName, strPassword) > 2)
                 {
-                    string[] MissionsList = { "No Missions Found" };
-
                     if (Directory.Exists(strMissionDirectory))
                         return Directory.GetFiles(strMissionDirectory);
                     else
-                        return MissionsList;
+                        return new[] { "No Missions Found" };
                 }
                 else
                 {
-                    LogFailure("Log Me", ref strUserName, "$//NONE\\\\$");
-                    var arrayToReturn = new[] { "Failure", "User Not Verified" };
-                    return arrayToReturn;
+                    LogFailure("Log Me", ref strUserName);
+                    return new[] { "Failure", "User Not Verified" };
                 }
             }
             catch (Exception e)
             {
-                LogFailure(e.ToString(), ref strUserName, "$//NONE\\\\$");
-                var array = new[] { e.Message, e.ToString() };
-                return array;
+                LogFailure(e.ToString(), ref strUserName);
+                return new[] { e.Message, e.ToString() };
             }
 
         }
@@ -243,7 +239,7 @@ namespace ZalroVel_Web_Service
                     //Instance Check
                     foreach (Process process in Process.GetProcesses())
                     {
-                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", ""))
                         {
                             return "Process currently running";
                         }
@@ -272,17 +268,15 @@ namespace ZalroVel_Web_Service
                     int intPORT = Conversions.ToInteger(set["PORT"]);
 
                     //Construct the MOTD text
-                    strMOTD = Strings.Replace(strMOTD, "\"", "", 1, -1, CompareMethod.Binary);
-                    strMOTD = Strings.Replace(strMOTD, "[", "", 1, -1, CompareMethod.Binary);
-                    strMOTD = Strings.Replace(strMOTD, "]", "", 1, -1, CompareMethod.Binary);
-                    strMOTD = Strings.Replace(strMOTD, "'", "", 1, -1, CompareMethod.Binary);
-                    string[] MOTD = Strings.Split(strMOTD, "|", -1, CompareMethod.Binary);
+                    strMOTD = Strings.Replace(strMOTD, "\"", "");
+                    strMOTD = Strings.Replace(strMOTD, "[", "");
+                    strMOTD = Strings.Replace(strMOTD, "]", "");
+                    strMOTD = Strings.Replace(strMOTD, "'", "");
+                    string[] MOTD = Strings.Split(strMOTD, "|");
                     strMOTD = "";
                     foreach (string s in MOTD)
                     {
-                        String i = s;
-                        i = "\"" + Strings.Trim(i) + "\",\r\n";
-                        strMOTD = strMOTD + i;
+                        strMOTD = strMOTD + "\"" + Strings.Trim(s) + "\",\r\n";
                     }
                     if (strMODS != "")
                     {
@@ -293,7 +287,7 @@ namespace ZalroVel_Web_Service
                     strFile = strFile.Replace("[ADMINPASSWORD]", adminPassword);
                     strFile = strFile.Replace("[SERVERNAME]", serverName);
                     strFile = strFile.Replace("[MOTD]", strMOTD);
-                    strFile = strFile.Replace("[MAXPLAYERS]", (maxPlayers).ToString());
+                    strFile = strFile.Replace("[MAXPLAYERS]", maxPlayers.ToString());
 
                     if (persistent)
                     {
@@ -360,7 +354,7 @@ namespace ZalroVel_Web_Service
                     //Start the server
                     var armDefaultStartup = new Process();
                     string strNewEXEToStart = strMainDirectory + "\\" + strExeName;
-                    string[] allMods = Strings.Split(strMODS, ";", -1, CompareMethod.Binary);
+                    string[] allMods = Strings.Split(strMODS, ";");
                     foreach (string checkMods in allMods)
                     {
                         if (checkMods.ToLower() == "beta")
@@ -377,14 +371,14 @@ namespace ZalroVel_Web_Service
                     armDefaultStartup.Start();
 
                     logUserName = Conversions.ToString(strUserName);
-                    LogGeneral("Server Started", ref logUserName, "$//NONE\\\\$");
+                    LogGeneral("Server Started", ref logUserName);
 
                     return "Success";
                 }
                 else
                 {
                     logUserName = Conversions.ToString(strUserName);
-                    LogFailure("Failed Server Start Attempt. Invalid Credentials", ref logUserName, "$//NONE\\\\$");
+                    LogFailure("Failed Server Start Attempt. Invalid Credentials", ref logUserName);
                     return "Failed";
                 }
 
@@ -392,7 +386,7 @@ namespace ZalroVel_Web_Service
             catch (Exception e)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(e.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(e.ToString(), ref logUserName);
                 return e.Message;
             }
         }
@@ -408,7 +402,7 @@ namespace ZalroVel_Web_Service
                     //Instance Check
                     foreach (Process process in Process.GetProcesses())
                     {
-                        if (process.ProcessName == Strings.Replace(strTSExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strTSExeName, ".exe", ""))
                         {
 
                             return "Process currently running";
@@ -426,14 +420,14 @@ namespace ZalroVel_Web_Service
                     armDefaultStartup.Start();
 
                     logUserName = Conversions.ToString(strUserName);
-                    LogGeneral("TS Server Started from " + strNewEXEToStart, ref logUserName, "$//NONE\\\\$");
+                    LogGeneral("TS Server Started from " + strNewEXEToStart, ref logUserName);
 
                     return "Success";
                 }
                 else
                 {
                     logUserName = Conversions.ToString(strUserName);
-                    LogFailure("Failed TS Server Start Attempt. Invalid Credentials", ref logUserName, "$//NONE\\\\$");
+                    LogFailure("Failed TS Server Start Attempt. Invalid Credentials", ref logUserName);
                     return "Failed";
                 }
 
@@ -441,7 +435,7 @@ namespace ZalroVel_Web_Service
             catch (Exception e)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(e.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(e.ToString(), ref logUserName);
                 return e.Message;
             }
         }
@@ -458,25 +452,25 @@ namespace ZalroVel_Web_Service
 
                     foreach (Process process in Process.GetProcesses())
                     {
-                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", ""))
                         {
                             process.Kill();
                             logUserName = Conversions.ToString(strUserName);
-                            LogGeneral("Server Stopped", ref logUserName, "$//NONE\\\\$");
+                            LogGeneral("Server Stopped", ref logUserName);
                             return true;
                         }
                     }
                     return false;
                 }
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure("Failed Server Stop. Invalid Credentials", ref logUserName, "$//NONE\\\\$");
+                LogFailure("Failed Server Stop. Invalid Credentials", ref logUserName);
 
 
             }
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
                 return false;
             }
 
@@ -500,21 +494,21 @@ namespace ZalroVel_Web_Service
                         {
                             process.Kill();
                             logUserName = Conversions.ToString(strUserName);
-                            LogGeneral("TS Server Stopped", ref logUserName, "$//NONE\\\\$");
+                            LogGeneral("TS Server Stopped", ref logUserName);
                             return true;
                         }
                     }
                     return false;
                 }
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure("Failed TS Server Stop. Invalid Credentials", ref logUserName, "$//NONE\\\\$");
+                LogFailure("Failed TS Server Stop. Invalid Credentials", ref logUserName);
 
 
             }
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
                 return false;
             }
 
@@ -533,7 +527,7 @@ namespace ZalroVel_Web_Service
                 {
                     foreach (Process process in Process.GetProcesses())
                     {
-                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", "", 1, -1, CompareMethod.Binary))
+                        if (process.ProcessName == Strings.Replace(strExeName, ".exe", ""))
                         {
                             StatusReturn[0] = Conversions.ToString(true);
                             return StatusReturn;
@@ -546,7 +540,7 @@ namespace ZalroVel_Web_Service
                 else
                 {
                     logUserName = Conversions.ToString(strUserName);
-                    LogFailure("Failed Server Status Request. Invalid Credentials", ref logUserName, "$//NONE\\\\$");
+                    LogFailure("Failed Server Status Request. Invalid Credentials", ref logUserName);
                     StatusReturn[0] = Conversions.ToString(false);
                     StatusReturn[1] = "Invalid User";
                 }
@@ -556,7 +550,7 @@ namespace ZalroVel_Web_Service
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
                 StatusReturn[0] = Conversions.ToString(false);
                 StatusReturn[1] = ex.Message;
                 StatusReturn[2] = ex.ToString();
@@ -589,7 +583,7 @@ namespace ZalroVel_Web_Service
                 else
                 {
                     logUserName = Conversions.ToString(strUserName);
-                    LogFailure("Failed Server Status Request. Invalid Credentials", ref logUserName, "$//NONE\\\\$");
+                    LogFailure("Failed Server Status Request. Invalid Credentials", ref logUserName);
                     StatusReturn[0] = Conversions.ToString(false);
                     StatusReturn[1] = "Invalid User";
                 }
@@ -599,7 +593,7 @@ namespace ZalroVel_Web_Service
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
                 StatusReturn[0] = Conversions.ToString(false);
                 StatusReturn[1] = ex.Message;
                 StatusReturn[2] = ex.ToString();
@@ -619,17 +613,17 @@ namespace ZalroVel_Web_Service
                     if (File.Exists(MissionName))
                     {
                         File.Delete(MissionName);
-                        LogGeneral("Mission " + MissionName + " deleted.", ref strUserName, "$//NONE\\\\$");
+                        LogGeneral("Mission " + MissionName + " deleted.", ref strUserName);
                         return true;
                     }
-                    LogGeneral("Mission " + MissionName + " deleted. File does not exist.", ref strUserName, "$//NONE\\\\$");
+                    LogGeneral("Mission " + MissionName + " deleted. File does not exist.", ref strUserName);
                     return false;
                 }
-                LogFailure("Mission " + MissionName + " not deleted. Invalid Credentials.", ref strUserName, "$//NONE\\\\$");
+                LogFailure("Mission " + MissionName + " not deleted. Invalid Credentials.", ref strUserName);
             }
             catch (Exception ex)
             {
-                LogFailure((ex.ToString()), ref strUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref strUserName);
                 return false;
             }
             return false;
@@ -655,34 +649,33 @@ namespace ZalroVel_Web_Service
                         }
                         strFileName = Path.GetFileName(strFileName.Replace('\\', '/'));
                         newFile = System.IO.File.Open(strMissionDirectory + strFileName, System.IO.FileMode.Create, System.IO.FileAccess.Write);
-                        long longlen = objFile.Length;
-                        newFile.Write(objFile, 0, (int)longlen);
+                        newFile.Write(objFile, 0, objFile.Length);
                         newFile.Flush();
                         newFile.Close();
-                        string newName = Strings.Replace(strFileName, "_", " ", 1, -1, CompareMethod.Binary);
+                        string newName = Strings.Replace(strFileName, "_", " ");
                         File.Move(strMissionDirectory + strFileName, strMissionDirectory + newName);
                         boolReturn = true;
                     }
                     catch (Exception ex)
                     {
                         string logUserName = strUserName;
-                        LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                        LogFailure(ex.ToString(), ref logUserName);
                         strReturn = "Exception Occurred. Error: " + ex.Message;
                     }
                     finally
                     {
                         if (newFile != null) newFile.Close();
                     }
-                    LogGeneral("New mission " + strFileName + " uploaded.", ref strUserName, "$//NONE\\\\$");
+                    LogGeneral("New mission " + strFileName + " uploaded.", ref strUserName);
                     return Conversions.ToString(boolReturn);
                 }
-                LogFailure("Attempted file upload canceled. Unauthorized.", ref strUserName, "$//NONE\\\\$");
+                LogFailure("Attempted file upload canceled. Unauthorized.", ref strUserName);
                 return Conversions.ToString(false);
 
             }
             catch (Exception ex)
             {
-                LogFailure(ex.ToString(), ref strUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref strUserName);
                 return ex.ToString();
             }
 
@@ -695,7 +688,7 @@ namespace ZalroVel_Web_Service
             string strLogMessage = "Failed ";
             if (returnInt > -2)
                 strLogMessage = "Successful ";
-            LogGeneral(strLogMessage + "User Login Attempt", ref strUserName, "$//NONE\\\\$");
+            LogGeneral(strLogMessage + "User Login Attempt", ref strUserName);
             return returnInt;
         }
 
@@ -715,12 +708,12 @@ namespace ZalroVel_Web_Service
                     FileEncrypt(UsersFile);
                     return returnTable;
                 }
-                LogFailure("Failed user list attempt. Unauthorized.", ref strUserName, "$//NONE\\\\$");
+                LogFailure("Failed user list attempt. Unauthorized.", ref strUserName);
                 return null;
             }
             catch (Exception ex)
             {
-                LogFailure(ex.ToString(), ref strUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref strUserName);
                 return null;
             }
 
@@ -756,7 +749,7 @@ namespace ZalroVel_Web_Service
                                 {
                                     foreach (DataRow row in userTable.Rows)
                                     {
-                                        if (Conversions.ToBoolean(Operators.CompareObjectEqual(row["username"], userUsername, false)))
+                                        if (Operators.ConditionalCompareObjectEqual(row["username"], userUsername, false))
                                         {
                                             return "User already exists. Add User aborted";
                                         }
@@ -779,7 +772,7 @@ namespace ZalroVel_Web_Service
                                     userTable.Rows.Add(userAdd);
                                     userTable.WriteXml(UsersFile);
                                     FileEncrypt(UsersFile);
-                                    LogGeneral("User " + userUsername + " added.", ref strUserName, "$//NONE\\\\$");
+                                    LogGeneral("User " + userUsername + " added.", ref strUserName);
                                     return "User Added";
                                 }
 
@@ -787,7 +780,7 @@ namespace ZalroVel_Web_Service
                                 {
                                     foreach (DataRow row in userTable.Rows)
                                     {
-                                        if (Conversions.ToBoolean(Operators.CompareObjectEqual(row["username"], userUsername, false)))
+                                        if (Operators.ConditionalCompareObjectEqual(row["username"], userUsername, false))
                                         {
                                             if (Operators.CompareString(userPassword, "$//NONE\\\\$", false) != 0)
                                                 row["password"] = userPassword;
@@ -799,7 +792,7 @@ namespace ZalroVel_Web_Service
                                     }
                                     userTable.WriteXml(UsersFile);
                                     FileEncrypt(UsersFile);
-                                    LogGeneral("User " + userUsername + " edited.", ref strUserName, "$//NONE\\\\$");
+                                    LogGeneral("User " + userUsername + " edited.", ref strUserName);
                                     return "User Modifed";
                                 }
                             case "DeleteUser":
@@ -812,14 +805,14 @@ namespace ZalroVel_Web_Service
                                     userTable.AcceptChanges();
                                     userTable.WriteXml(UsersFile);
                                     FileEncrypt(UsersFile);
-                                    LogGeneral("User " + userUsername + " deleted.", ref strUserName, "$//NONE\\\\$");
+                                    LogGeneral("User " + userUsername + " deleted.", ref strUserName);
                                     return "User " + userUsername + " Deleted";
                                 }
                         }
 
                     }
                 }
-                else if (Conversions.ToBoolean(VerifyUser(strUserName, strPassword) == -1 & !(File.Exists(UsersFile)) && Operators.CompareString(userFunction, "AddUser", false) == 0 && !(Operators.CompareString(userUsername, null, false) == 0) & !(Operators.CompareString(userPassword, null, false) == 0) & !(Operators.CompareString(userAdminLevel, null, false) == 0) & !(Operators.CompareString(userStartDate, null, false) == 0) & !(Operators.CompareString(userStopDate, null, false) == 0)))
+                else if (VerifyUser(strUserName, strPassword) == -1 & !(File.Exists(UsersFile)) && Operators.CompareString(userFunction, "AddUser", false) == 0 && !(Operators.CompareString(userUsername, null, false) == 0) & !(Operators.CompareString(userPassword, null, false) == 0) & !(Operators.CompareString(userAdminLevel, null, false) == 0) & !(Operators.CompareString(userStartDate, null, false) == 0) & !(Operators.CompareString(userStopDate, null, false) == 0))
                 {
                     var userCreateTable = new DataTable();
                     userCreateTable.TableName = "Users";
@@ -837,14 +830,14 @@ namespace ZalroVel_Web_Service
                     userCreateTable.Rows.Add(dtRow);
                     userCreateTable.WriteXml(UsersFile);
                     FileEncrypt(UsersFile);
-                    LogGeneral("User " + userUsername + " added.", ref strUserName, "$//NONE\\\\$");
+                    LogGeneral("User " + userUsername + " added.", ref strUserName);
                     return "User Added";
                 }
                 return null;
             }
             catch (Exception ex)
             {
-                LogFailure(ex.ToString(), ref strUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref strUserName);
                 return ex.ToString();
             }
 
@@ -863,17 +856,16 @@ namespace ZalroVel_Web_Service
                 }
                 if (VerifyUser(Conversions.ToString(strUserName), Conversions.ToString(strPassword)) > 2)
                 {
-                    string returnList = Strings.Replace(My.MyWebExtension.Computer.FileSystem.ReadAllText(strMainDirectory + "\\ban.txt"), Environment.NewLine, "||", 1, -1, CompareMethod.Binary);
-                    return returnList;
+                    return Strings.Replace(My.MyWebExtension.Computer.FileSystem.ReadAllText(strMainDirectory + "\\ban.txt"), Environment.NewLine, "||");
                 }
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure("Failed User Ban listing. User unauthorized.", ref logUserName, "$//NONE\\\\$");
+                LogFailure("Failed User Ban listing. User unauthorized.", ref logUserName);
 
             }
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
             }
             return null;
         }
@@ -914,18 +906,18 @@ namespace ZalroVel_Web_Service
                     writer.Close();
 
                     logUserName = Conversions.ToString(strUserName);
-                    LogGeneral(Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("User ", UserName), " banned")), ref logUserName, "$//NONE\\\\$");
+                    LogGeneral(Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("User ", UserName), " banned")), ref logUserName);
                     return Conversions.ToString(Operators.ConcatenateObject(Operators.ConcatenateObject("User ", UserName), " banned"));
                 }
 
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure("Failed Add Ban. Unauthorized.", ref logUserName, "$//NONE\\\\$");
+                LogFailure("Failed Add Ban. Unauthorized.", ref logUserName);
             }
 
             catch (Exception ex)
             {
                 logUserName = Conversions.ToString(strUserName);
-                LogFailure(ex.ToString(), ref logUserName, "$//NONE\\\\$");
+                LogFailure(ex.ToString(), ref logUserName);
                 return ex.Message;
             }
             return null;
@@ -936,7 +928,7 @@ namespace ZalroVel_Web_Service
             string logUserName = Conversions.ToString(strUserName);
             if (VerifyUser(logUserName, Conversions.ToString(strPassword)) <= 2)
             {
-                LogFailure("Failed Remove Ban. Unauthorized.", ref logUserName, "$//NONE\\\\$");
+                LogFailure("Failed Remove Ban. Unauthorized.", ref logUserName);
                 return null;
             }
 
@@ -986,10 +978,8 @@ namespace ZalroVel_Web_Service
                     }
                     foreach (DataRow UserDR in userTable.Rows)
                     {
-                        if (Conversions.ToBoolean(
-                          Operators.AndObject(Operators.CompareObjectEqual(UserDR["username"], UserName, false),
-                                              Operators.CompareObjectEqual(UserDR["password"], des.Decrypt(Password),
-                                                                           false))) &&
+                        if ((Operators.ConditionalCompareObjectEqual(UserDR["username"], UserName, false) &
+                             Operators.ConditionalCompareObjectEqual(UserDR["password"], des.Decrypt(Password), false)) &&
                             DateTime.Compare(DateAndTime.Now, Conversions.ToDate(UserDR["startdate"])) > 0 &
                             DateTime.Compare(DateAndTime.Now, Conversions.ToDate(UserDR["stopdate"])) < 0)
                         {
@@ -1021,9 +1011,7 @@ namespace ZalroVel_Web_Service
             //Checks if a specified path exists.  If not then it creates it.
             //This function assumes that the path is specified with at least 1 \ ex c:\test
             //a paramter of c:\test will return true, but it will not create the test folder.  This must be specified with at least 1 \ after it.
-            string sString = sFolder;
-            char[] cc = { '\\' };
-            string[] spath = sString.Split(cc);
+            string[] spath = sFolder.Split('\\');
             string spathNow = "";
 
             try
@@ -1102,9 +1090,8 @@ namespace ZalroVel_Web_Service
                 append = true;
             }
 
-            string temp = "General /// " + DateAndTime.Now + " /// " + userHostAddress + " /// " + Username + "/// " + Message;
             StreamWriter writer = new StreamWriter(FileName, append);
-            writer.WriteLine(temp);
+            writer.WriteLine("General /// " + DateAndTime.Now + " /// " + userHostAddress + " /// " + Username + "/// " + Message);
             writer.Close();
         }
 
@@ -1126,9 +1113,8 @@ namespace ZalroVel_Web_Service
                 append = true;
             }
 
-            string temp = "Failure /// " + DateAndTime.Now + " /// " + userHostAddress + " /// " + Username + "/// " + Message;
             StreamWriter writer = new StreamWriter(FileName, append);
-            writer.WriteLine(temp);
+            writer.WriteLine("Failure /// " + DateAndTime.Now + " /// " + userHostAddress + " /// " + Username + "/// " + Message);
             writer.Close();
         }
     }

@@ -83,8 +83,8 @@ Public Class ManagerTests
     <Fact>
     Public Sub StartShowsTheNewsThenListsTheSavedServerAndTheTodoList()
         Assert.Equal(File.ReadAllText("ReadMe.txt"), fixture.NewsText)
-        Assert.Equal(ManagerFixture.ServiceUrl, OnUi(Function() form.ComboBox1.SelectedValue))
-        Assert.Equal("This machine", OnUi(Function() form.ComboBox1.Text))
+        Assert.Equal(ManagerFixture.ServiceUrl, OnUi(Function() form.cbxServers.SelectedValue))
+        Assert.Equal("This machine", OnUi(Function() form.cbxServers.Text))
         Assert.Equal(File.ReadAllText("Todo.txt"), OnUi(Function() form.lblTodo.Text))
     End Sub
 
@@ -131,7 +131,7 @@ Public Class ManagerTests
                                  again.btnSave.PerformClick()
                              End Sub)
         UiDriver.Finish(restored)
-        Assert.Equal(ManagerFixture.ServiceUrl, OnUi(Function() form.ComboBox1.SelectedValue))
+        Assert.Equal(ManagerFixture.ServiceUrl, OnUi(Function() form.cbxServers.SelectedValue))
     End Sub
 
     <Fact>
@@ -213,7 +213,7 @@ Public Class ManagerTests
         Upload(Path.Combine(Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "zalrovel_missions")).FullName, "first_mission.Island.pbo"))
         ShowTab(form.tabConfig)
         OnUi(Sub()
-                 form.Label8.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.Label8, {EventArgs.Empty})
+                 form.lblRefreshMissions.GetType().GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form.lblRefreshMissions, {EventArgs.Empty})
                  form.cbxMission.SelectedItem = "first mission.Island"
                  form.cbxParam1.SelectedItem = 3
                  form.cbxParam2.SelectedItem = 4
@@ -264,17 +264,17 @@ Public Class ManagerTests
         For Each id As String In {"11111111", "22222222"}
             OnUi(Sub()
                      form.txbBanUser.Text = id
-                     form.Button1.PerformClick()
+                     form.btnBanUser.PerformClick()
                  End Sub)
         Next
         Assert.Equal({"11111111", "22222222"}, BanList())
 
         OnUi(Sub()
                  form.lbxBan.SelectedItem = "11111111"
-                 form.ToolStripMenuItem2.PerformClick()
+                 form.UnbanUserToolStripMenuItem.PerformClick()
              End Sub)
         Assert.Equal({"22222222"}, BanList())
-        OnUi(Sub() form.ToolStripMenuItem1.PerformClick())
+        OnUi(Sub() form.RefreshListToolStripMenuItem.PerformClick())
         Assert.Equal({"22222222"}, BanList())
     End Sub
 

@@ -31,7 +31,7 @@ Partial Class Form1
     Friend WithEvents cbxMission As System.Windows.Forms.ComboBox
     Friend WithEvents btnGetConfig As System.Windows.Forms.Button
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents lblRefreshMissions As System.Windows.Forms.Label
     Friend WithEvents txbMOTD As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
@@ -43,15 +43,15 @@ Partial Class Form1
     Friend WithEvents tabBanList As System.Windows.Forms.TabPage
     Friend WithEvents lbxBan As System.Windows.Forms.ListBox
     Friend WithEvents cmsBan As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RefreshListToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnbanUserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnBanUser As System.Windows.Forms.Button
     Friend WithEvents txbBanUser As System.Windows.Forms.TextBox
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Label16 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cbxServers As System.Windows.Forms.ComboBox
     Friend WithEvents btnConnect As System.Windows.Forms.Button
     Friend WithEvents btnEditServers As System.Windows.Forms.Button
     Friend WithEvents tabServer As System.Windows.Forms.TabPage

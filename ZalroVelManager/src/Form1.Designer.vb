@@ -65,7 +65,7 @@ Partial Class Form1
         Me.DifficultyDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.MissionsBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.Missions = New ZalroVel_Manager.Missions
-        Me.Label8 = New System.Windows.Forms.Label
+        Me.lblRefreshMissions = New System.Windows.Forms.Label
         Me.Label7 = New System.Windows.Forms.Label
         Me.cbxParam2 = New System.Windows.Forms.ComboBox
         Me.Label6 = New System.Windows.Forms.Label
@@ -84,11 +84,11 @@ Partial Class Form1
         Me.GroupBox2 = New System.Windows.Forms.GroupBox
         Me.txbBanUser = New System.Windows.Forms.TextBox
         Me.Label15 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.btnBanUser = New System.Windows.Forms.Button
         Me.lbxBan = New System.Windows.Forms.ListBox
         Me.cmsBan = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.RefreshListToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.UnbanUserToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.Label14 = New System.Windows.Forms.Label
         Me.Label27 = New System.Windows.Forms.Label
         Me.tabSecurity = New System.Windows.Forms.TabPage
@@ -122,7 +122,7 @@ Partial Class Form1
         Me.bwpServerStatus = New System.ComponentModel.BackgroundWorker
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.Label16 = New System.Windows.Forms.Label
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox
+        Me.cbxServers = New System.Windows.Forms.ComboBox
         Me.tmrSlowMaintenance = New System.Windows.Forms.Timer(Me.components)
         Me.btnEditServers = New System.Windows.Forms.Button
         Me.btnConnect = New System.Windows.Forms.Button
@@ -414,7 +414,7 @@ Partial Class Form1
         'cmsMissions
         '
         Me.cmsMissions.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RefreshToolStripMenuItem, Me.DeleteToolStripMenuItem})
-        Me.cmsMissions.Name = "ContextMenuStrip1"
+        Me.cmsMissions.Name = "cmsMissions"
         Me.cmsMissions.Size = New System.Drawing.Size(129, 48)
         '
         'RefreshToolStripMenuItem
@@ -596,7 +596,7 @@ Partial Class Form1
         '
         Me.GroupBox1.Controls.Add(Me.btnAddMission)
         Me.GroupBox1.Controls.Add(Me.dgMissions)
-        Me.GroupBox1.Controls.Add(Me.Label8)
+        Me.GroupBox1.Controls.Add(Me.lblRefreshMissions)
         Me.GroupBox1.Controls.Add(Me.Label7)
         Me.GroupBox1.Controls.Add(Me.cbxParam2)
         Me.GroupBox1.Controls.Add(Me.Label6)
@@ -696,15 +696,15 @@ Partial Class Form1
         Me.Missions.DataSetName = "Missions"
         Me.Missions.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
         '
-        'Label8
+        'lblRefreshMissions
         '
-        Me.Label8.BackColor = System.Drawing.Color.Gainsboro
-        Me.Label8.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label8.Image = CType(resources.GetObject("Label8.Image"), System.Drawing.Image)
-        Me.Label8.Location = New System.Drawing.Point(322, 19)
-        Me.Label8.Name = "Label8"
-        Me.Label8.Size = New System.Drawing.Size(21, 21)
-        Me.Label8.TabIndex = 13
+        Me.lblRefreshMissions.BackColor = System.Drawing.Color.Gainsboro
+        Me.lblRefreshMissions.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.lblRefreshMissions.Image = CType(resources.GetObject("lblRefreshMissions.Image"), System.Drawing.Image)
+        Me.lblRefreshMissions.Location = New System.Drawing.Point(322, 19)
+        Me.lblRefreshMissions.Name = "lblRefreshMissions"
+        Me.lblRefreshMissions.Size = New System.Drawing.Size(21, 21)
+        Me.lblRefreshMissions.TabIndex = 13
         '
         'Label7
         '
@@ -847,7 +847,7 @@ Partial Class Form1
         '
         Me.GroupBox2.Controls.Add(Me.txbBanUser)
         Me.GroupBox2.Controls.Add(Me.Label15)
-        Me.GroupBox2.Controls.Add(Me.Button1)
+        Me.GroupBox2.Controls.Add(Me.btnBanUser)
         Me.GroupBox2.Location = New System.Drawing.Point(15, 3)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(439, 87)
@@ -873,16 +873,16 @@ Partial Class Form1
         Me.Label15.TabIndex = 5
         Me.Label15.Text = "Type the users 8 digit ID into the box and click Ban Them to add them to the list"
         '
-        'Button1
+        'btnBanUser
         '
-        Me.Button1.Image = My.Resources.Resources.user_add
-        Me.Button1.Location = New System.Drawing.Point(335, 13)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(85, 30)
-        Me.Button1.TabIndex = 2
-        Me.Button1.Text = "Ban Them"
-        Me.Button1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.btnBanUser.Image = My.Resources.Resources.user_add
+        Me.btnBanUser.Location = New System.Drawing.Point(335, 13)
+        Me.btnBanUser.Name = "btnBanUser"
+        Me.btnBanUser.Size = New System.Drawing.Size(85, 30)
+        Me.btnBanUser.TabIndex = 2
+        Me.btnBanUser.Text = "Ban Them"
+        Me.btnBanUser.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnBanUser.UseVisualStyleBackColor = True
         '
         'lbxBan
         '
@@ -897,23 +897,23 @@ Partial Class Form1
         '
         'cmsBan
         '
-        Me.cmsBan.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2})
-        Me.cmsBan.Name = "ContextMenuStrip1"
+        Me.cmsBan.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RefreshListToolStripMenuItem, Me.UnbanUserToolStripMenuItem})
+        Me.cmsBan.Name = "cmsBan"
         Me.cmsBan.Size = New System.Drawing.Size(136, 48)
         '
-        'ToolStripMenuItem1
+        'RefreshListToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Image = CType(resources.GetObject("ToolStripMenuItem1.Image"), System.Drawing.Image)
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(135, 22)
-        Me.ToolStripMenuItem1.Text = "Refresh List"
+        Me.RefreshListToolStripMenuItem.Image = CType(resources.GetObject("RefreshListToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.RefreshListToolStripMenuItem.Name = "RefreshListToolStripMenuItem"
+        Me.RefreshListToolStripMenuItem.Size = New System.Drawing.Size(135, 22)
+        Me.RefreshListToolStripMenuItem.Text = "Refresh List"
         '
-        'ToolStripMenuItem2
+        'UnbanUserToolStripMenuItem
         '
-        Me.ToolStripMenuItem2.Image = My.Resources.Resources.user_delete
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(135, 22)
-        Me.ToolStripMenuItem2.Text = "Unban User"
+        Me.UnbanUserToolStripMenuItem.Image = My.Resources.Resources.user_delete
+        Me.UnbanUserToolStripMenuItem.Name = "UnbanUserToolStripMenuItem"
+        Me.UnbanUserToolStripMenuItem.Size = New System.Drawing.Size(135, 22)
+        Me.UnbanUserToolStripMenuItem.Text = "Unban User"
         '
         'Label14
         '
@@ -1236,13 +1236,13 @@ Partial Class Form1
         Me.Label16.TabIndex = 2
         Me.Label16.Text = "Select Server"
         '
-        'ComboBox1
+        'cbxServers
         '
-        Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Location = New System.Drawing.Point(83, 6)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(201, 21)
-        Me.ComboBox1.TabIndex = 3
+        Me.cbxServers.FormattingEnabled = True
+        Me.cbxServers.Location = New System.Drawing.Point(83, 6)
+        Me.cbxServers.Name = "cbxServers"
+        Me.cbxServers.Size = New System.Drawing.Size(201, 21)
+        Me.cbxServers.TabIndex = 3
         '
         'tmrSlowMaintenance
         '
@@ -1326,7 +1326,7 @@ Partial Class Form1
         Me.ClientSize = New System.Drawing.Size(559, 595)
         Me.Controls.Add(Me.btnEditServers)
         Me.Controls.Add(Me.btnConnect)
-        Me.Controls.Add(Me.ComboBox1)
+        Me.Controls.Add(Me.cbxServers)
         Me.Controls.Add(Me.Label16)
         Me.Controls.Add(Me.TabControl1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)

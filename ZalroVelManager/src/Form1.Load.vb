@@ -52,7 +52,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Reads the server list file and binds it to ComboBox1. Whenever the file is missing or holds
+    ''' Reads the server list file and binds it to cbxServers. Whenever the file is missing or holds
     ''' no server rows, the server editor opens: this method calls itself again after a save, and
     ''' the Manager closes when the editor is cancelled.
     ''' </summary>
@@ -70,16 +70,16 @@ Partial Public Class Form1
                         Dim dt2 As New DataTable
                         ' Binding an empty table first detaches the previous source, so the list
                         ' is rebuilt from the reloaded table.
-                        ComboBox1.DataSource = dt2
-                        ComboBox1.Refresh()
-                        ComboBox1.DataSource = dtServerList.Tables(0)
+                        cbxServers.DataSource = dt2
+                        cbxServers.Refresh()
+                        cbxServers.DataSource = dtServerList.Tables(0)
                         If dtServerList.Tables(0).Rows.Count = 0 Then
                         Else
-                            ComboBox1.DisplayMember = "Server Name"
+                            cbxServers.DisplayMember = "Server Name"
                             ' SelectedValue then yields the web service location of the chosen
                             ' server, not its name.
-                            ComboBox1.ValueMember = "Web Service Location"
-                            ComboBox1.Refresh()
+                            cbxServers.ValueMember = "Web Service Location"
+                            cbxServers.Refresh()
                         End If
                     Else
                         Fail = True

@@ -49,7 +49,6 @@ Public Class frmEditServers
     End Sub
 
     Private Sub MakeTable()
-        Dim tmpDs As New DataSet
         Dim tmpDt As New DataTable("Servers")
         With tmpDt
             .Columns.Add("Server Name", System.Type.GetType("System.String"))

@@ -67,10 +67,9 @@ Partial Public Class Form1
                 'This is throwing a error if there is no data in the dt after reading the xml
                 If dtServerList.Tables.Count > 0 Then
                     If dtServerList.Tables(0).Rows.Count > 0 Then
-                        Dim dt2 As New DataTable
                         ' Binding an empty table first detaches the previous source, so the list
                         ' is rebuilt from the reloaded table.
-                        cbxServers.DataSource = dt2
+                        cbxServers.DataSource = New DataTable
                         cbxServers.Refresh()
                         cbxServers.DataSource = dtServerList.Tables(0)
                         If dtServerList.Tables(0).Rows.Count = 0 Then
@@ -128,10 +127,8 @@ Partial Public Class Form1
             ' The versions must match as exact strings. Any difference, even in spacing, refuses
             ' the connection.
             Dim oMsg As String = oWS.VersionVerify()
-            Dim s As String = ""
             If oMsg <> Version Then
-                s = "Server Version: " & oMsg & vbCrLf & "Client Version: " & Version & vbCrLf & vbCrLf & "Version do not match. Cannot connect"
-                MsgBox(s, MsgBoxStyle.Critical, "Version Mismatch")
+                MsgBox("Server Version: " & oMsg & vbCrLf & "Client Version: " & Version & vbCrLf & vbCrLf & "Version do not match. Cannot connect", MsgBoxStyle.Critical, "Version Mismatch")
                 Return False
             End If
             Return True

@@ -51,7 +51,7 @@ Partial Public Class Form1
 
             frmEditUser.txbUsername.Text = dgvUsers.Item(0, currentRow).Value
 
-            frmEditUser.cbxAdminLevel.SelectedItem() = dgvUsers.Item(2, currentRow).Value
+            frmEditUser.cbxAdminLevel.SelectedItem = dgvUsers.Item(2, currentRow).Value
 
 
             frmEditUser.dtpAdminFrom.Value = CDate(dgvUsers.Item(3, currentRow).Value)
@@ -116,8 +116,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub bwpUploadFile_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwpUploadFile.DoWork
-        Dim newfle As New IO.FileInfo(e.Argument)
-        doFileUploadViaWebService(newfle)
+        doFileUploadViaWebService(New IO.FileInfo(e.Argument))
     End Sub
 
     Private Sub bwpUploadFile_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs) Handles bwpUploadFile.ProgressChanged

@@ -49,7 +49,6 @@ Public Class frmEditServers
     End Sub
 
     Private Sub MakeTable()
-        Dim DS As New Data.DataSet
         Dim DT As New Data.DataTable("Servers")
 
         DT.Columns.Add("Server Name", Type.GetType("System.String"))

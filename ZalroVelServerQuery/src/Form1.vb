@@ -97,16 +97,12 @@ Public Class Form1
         Try
             ' The query goes out from the listener's socket, so the server's reply, which goes back
             ' to the port it came from, reaches the listener.
-            Dim udpClient As System.Net.Sockets.UdpClient = receivingUdpClient
             Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse(txbQryIP.Text)
-            ' A bad address or non-numeric port throws here and is written to the log by the outer
-            ' Catch.
+            ' A bad address or non-numeric port throws here and is written to the log by the Catch.
             Dim port As Integer = CInt(txbQryPort.Text)
-            Dim sendBytes As Byte() = {}
+            Dim sendBytes As Byte() = System.Text.Encoding.ASCII.GetBytes(";þý.CORYÿÿ.")
 
-            sendBytes = System.Text.Encoding.ASCII.GetBytes(";þý.CORYÿÿ.")
-
-            Dim bytesSent As Integer = udpClient.Send(sendBytes, sendBytes.Length, New System.Net.IPEndPoint(ip, port))
+            Dim bytesSent As Integer = receivingUdpClient.Send(sendBytes, sendBytes.Length, New System.Net.IPEndPoint(ip, port))
 
             ' Settings are stored once the query is sent, so an entry that fails is not kept for the
             ' listener and saved on exit.
@@ -132,10 +128,8 @@ Public Class Form1
         bwpReceiveUDP.ReportProgress(0, "Waiting for reply")
         SocketNO = intCurrentPort
         receivingUdpClient = New System.Net.Sockets.UdpClient(SocketNO)
-        Dim bits As BitArray
         'Wait for a connection
         Dim receiveBytes As [Byte]() = receivingUdpClient.Receive(RemoteIpEndPoint)
-        bits = New BitArray(receiveBytes)
 
         Dim returnData As String
         ' Read as ASCII, one byte per character, as the query and the reset are sent.
@@ -195,7 +189,6 @@ Public Class Form1
             ' and the timer starts a new one.
             Dim ip As System.Net.IPAddress = System.Net.IPAddress.Parse("127.0.0.1")
             Dim port As Integer = intCurrentPort
-            Dim sendBytes As Byte() = {}
 
             'Connect to the host
             Try
@@ -206,7 +199,7 @@ Public Class Form1
                 udpClient.Connect(ip, port)
             End Try
 
-            sendBytes = System.Text.Encoding.ASCII.GetBytes("RESET UDP")
+            Dim sendBytes As Byte() = System.Text.Encoding.ASCII.GetBytes("RESET UDP")
             Dim bytesSent As Integer = udpClient.Send(sendBytes, sendBytes.Length)
             udpClient.Close()
 
